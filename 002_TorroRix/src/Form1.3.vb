@@ -1,5 +1,5 @@
 Imports System.IO
-Imports OSSMTP
+Imports LanraDex
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
@@ -11,17 +11,17 @@ Partial Public Class Form1
     ''' "paid".
     ''' </summary>
     Public account As String
-    Public listnumber As String
+    Public listnumber As String = "1"
     ''' <summary>
     ''' The list path is built as datapath &amp; "\list...", so datapath should not end with a
     ''' separator.
     ''' </summary>
-    Public datapath As String
+    Public datapath As String = CurDir()
     ''' <summary>
     ''' One session is used by both the test and the send, so property values carry over between
     ''' them.
     ''' </summary>
-    Public WithEvents oSMTP As OSSMTP.SMTPSession
+    Public WithEvents oSMTP As LanraDex.SMTP = CreateObject("LanraDex.SMTP")
     Public WithEvents xlApp As Excel.Application
     Public WithEvents explorer1 As SHDocVw.InternetExplorer
     Friend WithEvents a As System.Windows.Forms.TextBox
@@ -52,7 +52,7 @@ Partial Public Class Form1
     ''' Removes every line whose first comma-separated field equals the address in box a. The list
     ''' file is rewritten through listout.txt in the working directory, not in datapath.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         'Remove
         Me.Cursor = Cursors.WaitCursor
         Me.Enabled = False
@@ -123,7 +123,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         ' Test Email Connection
         Me.Cursor = Cursors.WaitCursor
         Dim replymessage, holderstring As String
@@ -169,7 +169,7 @@ Partial Public Class Form1
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         'Save Config
         Dim SettingsFile As New FileStream("config.txt", FileMode.Create, FileAccess.Write)
         Dim writer As New StreamWriter(SettingsFile)
@@ -345,7 +345,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Initial Load
         Dim terms As String = "This system must not be used to send unsolicated email (spam)" & vbNewLine & "By pressing yes you argree to the following" & vbNewLine & vbNewLine & "1. You must only send emails to people who have given their permission" & vbNewLine & "2. You must provide a removal option in your messages and honour all" & vbNewLine & "     removals promptly" & vbNewLine & "3. You must read our full terms and conditions from the link in the" & vbNewLine & "     lower right of the main window"
         If MessageBox.Show(terms, "Quadenor Newsletter System Terms and Conditions", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then
@@ -526,7 +526,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Closing any workbook brings the form back to full opacity, re-enables it and quits Excel.
     ''' </summary>
-    Private Sub xlApp_WorkbookBeforeClose(ByVal Wb As Excel.Workbook, ByRef Cancel As Boolean)
+    Private Sub xlApp_WorkbookBeforeClose(ByVal Wb As Excel.Workbook, ByRef Cancel As Boolean) Handles xlApp.WorkbookBeforeClose
         'excel close actions
         Me.Opacity = 1
         Me.Enabled = True

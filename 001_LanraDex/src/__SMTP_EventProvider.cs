@@ -1,0 +1,34 @@
+namespace LanraDex
+{
+    using System.Runtime.InteropServices;
+
+    internal sealed partial class __SMTP_EventProvider
+    {
+        /// <summary>
+        /// Unadvises every sink still in the list and releases the connection point. Errors are
+        /// swallowed, because this also runs when the provider is disposed.
+        /// </summary>
+        public void Finalize()
+        {
+            System.Threading.Monitor.Enter(this);
+            try
+            {
+                if (this.m_ConnectionPoint != null)
+                {
+                    foreach (__SMTP_SinkHelper tmpSinkHelper in this.m_aEventSinkHelpers)
+                    {
+                        this.m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
+                    }
+                    Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                }
+            }
+            catch (System.Exception)
+            {
+            }
+            finally
+            {
+                System.Threading.Monitor.Exit(this);
+            }
+        }
+    }
+}

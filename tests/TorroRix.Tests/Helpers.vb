@@ -1,6 +1,10 @@
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+
 ''' <summary>
 ''' Each test runs in a fresh temp folder made the current folder, where Form1 keeps its files.
-''' Dialogs are answered from a timer, since the job blocks in ShowDialog until they close.
+''' Dialogs are answered from a timer, since the job waits in ShowDialog until they close.
 ''' </summary>
 Public Module Helpers
     Public Function NewFolder() As String
@@ -24,10 +28,87 @@ Public Module Helpers
         t.Start()
     End Sub
 
+    ''' <summary>
+    ''' Form1 as the program creates it, shown so that its Load runs, with the terms accepted.
+    ''' </summary>
     Public Function Started() As TorroRix.Form1
         Dim form As New TorroRix.Form1()
         OnNextDialog(Sub(terms) terms.DialogResult = DialogResult.Yes)
         form.Show()
         Return form
     End Function
+
+    ''' <summary>
+    ''' Types a path into Mono's file dialog and presses Open.
+    ''' </summary>
+    Public Sub ChooseFile(dialog As Form, file As String)
+        dialog.Controls.OfType(Of ComboBox)().First(Function(box) box.GetType() Is GetType(ComboBox) AndAlso box.Text = "").Text = file
+        dialog.Controls.OfType(Of Button)().First(Function(button) button.Text = "Open").PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the button's tab, as a user would, and clicks it.
+    ''' </summary>
+    Public Sub Press(button As Button)
+        Dim page As Control = button.Parent
+        Do Until TypeOf page Is TabPage
+            page = page.Parent
+        Loop
+        CType(page.Parent, TabControl).SelectedTab = page
+        button.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Raises a control's event through its protected On... method, for controls with no
+    ''' PerformClick.
+    ''' </summary>
+    Public Sub Raise(control As Control, method As String, e As EventArgs)
+        control.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(control, {e})
+    End Sub
+
+    Public Function FreePort() As Integer
+        Dim probe As New TcpListener(IPAddress.Loopback, 0)
+        probe.Start()
+        FreePort = CType(probe.LocalEndpoint, IPEndPoint).Port
+        probe.Stop()
+    End Function
+
+    ''' <summary>
+    ''' The body of a stored message: an ASCII body is sent as it is.
+    ''' </summary>
+    Public Function Body(mail As String) As String
+        Return mail.Substring(mail.IndexOf(vbLf & vbLf) + 2).TrimEnd()
+    End Function
 End Module
+
+''' <summary>
+''' A real SMTP server on 127.0.0.1: Debian's aiosmtpd, storing what it receives in a maildir.
+''' </summary>
+Public NotInheritable Class MailServer
+    Implements IDisposable
+
+    Public ReadOnly Port As Integer = FreePort()
+    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+    Private ReadOnly server As Process
+
+    Public Sub New()
+        server = Process.Start("/usr/bin/python3", $"-m aiosmtpd -n -l 127.0.0.1:{Port} -c aiosmtpd.handlers.Mailbox {dir}")
+        For i = 1 To 100
+            Try
+                Call New TcpClient("127.0.0.1", Port).Close()
+                Return
+            Catch ex As SocketException
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
+    End Sub
+
+    Public Function Messages() As String()
+        Dim received As String = Path.Combine(dir, "new")
+        Return If(Directory.Exists(received), Directory.GetFiles(received).Select(AddressOf File.ReadAllText).ToArray(), {})
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        server.Kill()
+    End Sub
+End Class

@@ -112,3 +112,61 @@ Public NotInheritable Class MailServer
         server.Kill()
     End Sub
 End Class
+
+''' <summary>
+''' Just enough of an SMTP server, offering AUTH LOGIN, to see whether a client logs in; it keeps
+''' every line it is sent.
+''' </summary>
+Public NotInheritable Class AuthListener
+    Implements IDisposable
+
+    Public ReadOnly Lines As New List(Of String)
+    Private ReadOnly listener As New TcpListener(IPAddress.Loopback, 0)
+
+    Public Sub New()
+        listener.Start()
+        Threading.Tasks.Task.Run(AddressOf Serve)
+    End Sub
+
+    Public ReadOnly Property Port As Integer
+        Get
+            Return CType(listener.LocalEndpoint, IPEndPoint).Port
+        End Get
+    End Property
+
+    Private Sub Serve()
+        Do
+            Using client = listener.AcceptTcpClient(), stream = client.GetStream(), reader As New StreamReader(stream), writer As New StreamWriter(stream) With {.AutoFlush = True, .NewLine = vbCrLf}
+                writer.WriteLine("220 ready")
+                Dim line As String = reader.ReadLine()
+                Do Until line Is Nothing OrElse line = "QUIT"
+                    SyncLock Lines
+                        Lines.Add(line)
+                    End SyncLock
+                    If line.StartsWith("EHLO") Then
+                        writer.WriteLine("250-localhost" & vbCrLf & "250 AUTH LOGIN")
+                    ElseIf line.StartsWith("AUTH LOGIN") Then
+                        writer.WriteLine("334 VXNlcm5hbWU6")
+                        Lines.Add(reader.ReadLine())
+                        writer.WriteLine("334 UGFzc3dvcmQ6")
+                        Lines.Add(reader.ReadLine())
+                        writer.WriteLine("235 ok")
+                    ElseIf line = "DATA" Then
+                        writer.WriteLine("354 go on")
+                        Do Until reader.ReadLine() = "."
+                        Loop
+                        writer.WriteLine("250 queued")
+                    Else
+                        writer.WriteLine("250 ok")
+                    End If
+                    line = reader.ReadLine()
+                Loop
+                writer.WriteLine("221 bye")
+            End Using
+        Loop
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        listener.Stop()
+    End Sub
+End Class

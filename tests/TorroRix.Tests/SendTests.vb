@@ -38,6 +38,29 @@ Public Class SendTests
     End Sub
 
     <Fact>
+    Public Sub SendTestLogsInOnlyForALoginType()
+        NewFolder()
+        Using server As New AuthListener(), form = Started()
+            form.smtpserver.Text = "127.0.0.1"
+            form.oSMTP.Port = server.Port
+            form.username.Text = "user"
+            form.password.Text = "secret"
+            form.testemail.Text = "test@example.com"
+            form.defaultemail.Text = "from@example.com"
+            form.authtype.Text = "Login (most common)"
+            Press(form.Button6)
+            Assert.Equal("SMTP connection closed", form.oSMTP.Status)
+            Dim login = server.Lines.IndexOf("AUTH LOGIN")
+            Assert.Equal({"dXNlcg==", "c2VjcmV0"}, server.Lines.Skip(login + 1).Take(2))
+            server.Lines.Clear()
+            form.authtype.Text = "None"
+            Press(form.Button6)
+            Assert.Equal("SMTP connection closed", form.oSMTP.Status)
+            Assert.DoesNotContain(server.Lines, Function(l) l.StartsWith("AUTH"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SendTestShowsTheStatusOfARefusingServer()
         NewFolder()
         Using form = Started()

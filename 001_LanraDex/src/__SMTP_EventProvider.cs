@@ -5,8 +5,8 @@ namespace LanraDex
     internal sealed partial class __SMTP_EventProvider
     {
         /// <summary>
-        /// Unadvises every sink still in the list and releases the connection point. Errors are
-        /// swallowed, because this also runs when the provider is disposed.
+        /// Unadvises every sink still in the list and releases the connection point. It never
+        /// throws, so that Dispose always completes.
         /// </summary>
         public void Finalize()
         {

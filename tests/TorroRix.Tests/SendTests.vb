@@ -4,6 +4,13 @@
 ''' </summary>
 <Collection("Form1")>
 Public Class SendTests
+    Private Shared Sub PointAt(form As TorroRix.Form1, port As Integer)
+        form.smtpserver.Text = "127.0.0.1"
+        form.oSMTP.Port = port
+        form.defaultemail.Text = "from@example.com"
+        form.testemail.Text = "test@example.com"
+    End Sub
+
     <Fact>
     Public Sub LoadFillsTheMessageAndClearEmptiesIt()
         Dim dir = NewFolder()
@@ -24,11 +31,8 @@ Public Class SendTests
     Public Sub SendTestReachesTheTestingAddress()
         NewFolder()
         Using server As New MailServer(), form = Started()
-            form.smtpserver.Text = "127.0.0.1"
-            form.oSMTP.Port = server.Port
+            PointAt(form, server.Port)
             form.authtype.Text = "None"
-            form.defaultemail.Text = "from@example.com"
-            form.testemail.Text = "test@example.com"
             Press(form.Button6)
             Dim mail = server.Messages().Single()
             Assert.Contains("From: from@example.com", mail)
@@ -41,12 +45,9 @@ Public Class SendTests
     Public Sub SendTestLogsInOnlyForALoginType()
         NewFolder()
         Using server As New AuthListener(), form = Started()
-            form.smtpserver.Text = "127.0.0.1"
-            form.oSMTP.Port = server.Port
+            PointAt(form, server.Port)
             form.username.Text = "user"
             form.password.Text = "secret"
-            form.testemail.Text = "test@example.com"
-            form.defaultemail.Text = "from@example.com"
             form.authtype.Text = "Login (most common)"
             Press(form.Button6)
             Assert.Equal("SMTP connection closed", form.oSMTP.Status)
@@ -64,10 +65,7 @@ Public Class SendTests
     Public Sub SendTestShowsTheStatusOfARefusingServer()
         NewFolder()
         Using form = Started()
-            form.smtpserver.Text = "127.0.0.1"
-            form.oSMTP.Port = FreePort()
-            form.defaultemail.Text = "from@example.com"
-            form.testemail.Text = "test@example.com"
+            PointAt(form, FreePort())
             Press(form.Button6)
             Assert.NotEqual("SMTP connection closed", form.oSMTP.Status)
             Assert.StartsWith(form.oSMTP.Status & vbNewLine, form.TextBox1.Text)
@@ -79,8 +77,7 @@ Public Class SendTests
         NewFolder()
         File.WriteAllLines("list1.csv", {"one@example.com", "", "not-an-address", "two@example.com", "sp ace@example.com"})
         Using server As New MailServer(), form = Started()
-            form.smtpserver.Text = "127.0.0.1"
-            form.oSMTP.Port = server.Port
+            PointAt(form, server.Port)
             form.authtype.Text = "None"
             form.TextBox3.Text = "from@example.com"
             form.message.Text = "<p>News</p>"

@@ -73,9 +73,9 @@ namespace LanraDex {
         public void remove_MessageSaved(LanraDex.__SMTP_MessageSavedEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                // If no sink holds the handler, the loop ends without any change and no error is
-                // raised.
-                int aEventSinkHelpersCount = this.m_aEventSinkHelpers.Count;
+                // If no sink holds the handler, or no sink was added since the list was last
+                // cleared, the loop ends without any change and no error is raised.
+                int aEventSinkHelpersCount = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index = 0;
                 if ((0 < aEventSinkHelpersCount)) {
                     do  {
@@ -143,7 +143,7 @@ namespace LanraDex {
             try {
                 // This follows the same rules as MessageSaved: the first match is removed, and the
                 // connection point is released when it was the only sink.
-                int aEventSinkHelpersCount = this.m_aEventSinkHelpers.Count;
+                int aEventSinkHelpersCount = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index = 0;
                 if ((0 < aEventSinkHelpersCount)) {
                     do  {
@@ -196,7 +196,7 @@ namespace LanraDex {
             try {
                 // This follows the same rules as MessageSaved: the first match is removed, and the
                 // connection point is released when it was the only sink.
-                int aEventSinkHelpersCount = this.m_aEventSinkHelpers.Count;
+                int aEventSinkHelpersCount = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index = 0;
                 if ((0 < aEventSinkHelpersCount)) {
                     do  {
@@ -249,7 +249,7 @@ namespace LanraDex {
             try {
                 // This follows the same rules as MessageSaved: the first match is removed, and the
                 // connection point is released when it was the only sink.
-                int aEventSinkHelpersCount = this.m_aEventSinkHelpers.Count;
+                int aEventSinkHelpersCount = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index = 0;
                 if ((0 < aEventSinkHelpersCount)) {
                     do  {
@@ -302,7 +302,7 @@ namespace LanraDex {
             try {
                 // This follows the same rules as MessageSaved: the first match is removed, and the
                 // connection point is released when it was the only sink.
-                int aEventSinkHelpersCount = this.m_aEventSinkHelpers.Count;
+                int aEventSinkHelpersCount = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index = 0;
                 if ((0 < aEventSinkHelpersCount)) {
                     do  {
@@ -355,7 +355,7 @@ namespace LanraDex {
             try {
                 // This follows the same rules as MessageSaved: the first match is removed, and the
                 // connection point is released when it was the only sink.
-                int aEventSinkHelpersCount = this.m_aEventSinkHelpers.Count;
+                int aEventSinkHelpersCount = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index = 0;
                 if ((0 < aEventSinkHelpersCount)) {
                     do  {

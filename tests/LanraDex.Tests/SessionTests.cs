@@ -87,6 +87,13 @@ namespace LanraDex.Tests
             SMTP session = NewSession(25);
             int twice = 0, other = 0;
             __SMTP_StatusChangedEventHandler counted = status => twice++;
+            // Removing before any sink was added changes nothing, for each of the six events.
+            session.remove_MessageSaved(() => { });
+            session.remove_ErrorSMTP((short number, ref string description) => { });
+            session.remove_StatusChanged(counted);
+            session.remove_CloseSMTP(() => { });
+            session.remove_SendSMTP(() => { });
+            session.remove_ConnectSMTP(() => { });
             session.add_StatusChanged(counted);
             session.add_StatusChanged(counted);
             session.add_StatusChanged(status => other++);

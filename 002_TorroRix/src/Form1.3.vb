@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Security.Cryptography
 Imports LanraDex
 
 Partial Public Class Form1
@@ -56,7 +57,7 @@ Partial Public Class Form1
         'Remove
         Me.Cursor = Cursors.WaitCursor
         Me.Enabled = False
-        Dim deleteemail, holderstring As String
+        Dim deleteemail, holderstring, wholeline As String
         Dim thislen, found, deleted As Integer
         deleteemail = a.Text
         Dim filelistdata As String = datapath & "\list" & listnumber & ".csv"
@@ -71,6 +72,7 @@ Partial Public Class Form1
         Try
             While reader.Peek() > -1
                 holderstring = reader.ReadLine
+                wholeline = holderstring
 
                 thislen = Len(holderstring)
 
@@ -78,12 +80,12 @@ Partial Public Class Form1
                 If found = -1 Then
                     found = thislen
                 End If
-                'Chop off after the comma
+                'Chop off after the comma to compare the address alone
                 holderstring = holderstring.Substring(0, found)
 
-                'Write it out if it's not the one we want to delete
+                'Write the whole line out if it's not the one we want to delete
                 If holderstring <> deleteemail Then
-                    writer.WriteLine(holderstring)
+                    writer.WriteLine(wholeline)
                 End If
 
                 If holderstring = deleteemail Then
@@ -110,13 +112,16 @@ Partial Public Class Form1
 
             System.IO.File.Delete("listout.txt")
 
-        Catch ex As IOException
+        Catch ex As Exception
 
             MsgBox(ex.Message)
 
+        Finally
+            reader.Close()
+            writer.Close()
         End Try
 
-        ' The address box is cleared after every attempt, including after an IOException.
+        ' The address box is cleared after every attempt, including after an error.
         a.Text = ""
         Me.Enabled = True
         Me.Cursor = Cursors.Arrow
@@ -175,7 +180,8 @@ Partial Public Class Form1
         Dim writer As New StreamWriter(SettingsFile)
 
         writer.WriteLine(username.Text)
-        writer.WriteLine(password.Text)
+        ' The password is kept protected for this Windows user, not as plain text.
+        writer.WriteLine(Convert.ToBase64String(ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(password.Text), Nothing, DataProtectionScope.CurrentUser)))
         writer.WriteLine("dummy line not used anymore")
         writer.WriteLine(authtype.Text)
         writer.WriteLine(smtpserver.Text)
@@ -224,6 +230,8 @@ Partial Public Class Form1
         FileClose(1)
 
         'START CACHE DELETION - IMPORTANT!
+        ' The browser of the last send is quit before a new one starts, so they don't pile up.
+        If explorer1 IsNot Nothing Then explorer1.Quit()
         explorer1 = New SHDocVw.InternetExplorer
         explorer1.Visible = False
         filedate = CStr(System.DateTime.Now)
@@ -366,6 +374,12 @@ Partial Public Class Form1
             ' placeholder line.
             iusername = reader3.ReadLine
             ipassword = reader3.ReadLine
+            ' A line that does not unprotect, as saved before the password was protected, is
+            ' taken as it stands.
+            Try
+                ipassword = System.Text.Encoding.UTF8.GetString(ProtectedData.Unprotect(Convert.FromBase64String(ipassword), Nothing, DataProtectionScope.CurrentUser))
+            Catch ex As Exception
+            End Try
             icustom = reader3.ReadLine
             iauthtype = reader3.ReadLine
             iserver = reader3.ReadLine

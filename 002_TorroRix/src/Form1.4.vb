@@ -170,6 +170,8 @@ Partial Public Class Form1
             System.IO.File.Delete(datalocation)
             System.IO.File.Copy(templist, datalocation)
             System.IO.File.Delete(templist)
+        ElseIf entry > 0 And listno > 1 Then
+            System.IO.File.WriteAllText(datalocation, "")
         End If
         If entry < 0 Then entry = 0
         If listno = 1 Then duplicatecount = 0
@@ -200,9 +202,8 @@ Partial Public Class Form1
                 lineLength = Len(entryLine)
                 commaPos = entryLine.IndexOf(",")
                 If commaPos = -1 Then commaPos = lineLength
-                entryLine = entryLine.Substring(0, commaPos)
-                If entryLine <> target Then writer.WriteLine(entryLine)
-                If entryLine = target Then removed = removed + 1
+                If entryLine.Substring(0, commaPos) <> target Then writer.WriteLine(entryLine)
+                If entryLine.Substring(0, commaPos) = target Then removed = removed + 1
             Loop
             reader.Close()
             writer.Close()
@@ -211,6 +212,9 @@ Partial Public Class Form1
             System.IO.File.Delete("listout.txt")
         Catch ex As System.IO.IOException
             MsgBox(ex.Message)
+        Finally
+            reader.Close()
+            writer.Close()
         End Try
         a.Text = ""
     End Sub

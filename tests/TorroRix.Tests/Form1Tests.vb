@@ -32,10 +32,15 @@ Public Class Form1Tests
             form.testemail.Text = "test@example.com"
             form.validcode.Text = "working"
             Press(form.Button5)
-            Assert.Equal({"user", "secret", "dummy line not used anymore", "Plain", "mail.example", "from@example.com", "test@example.com", "working"},
-                         File.ReadAllLines("config.txt"))
+            Dim saved = File.ReadAllLines("config.txt")
+            Assert.Equal({"user", "dummy line not used anymore", "Plain", "mail.example", "from@example.com", "test@example.com", "working"},
+                         saved.Where(Function(line, i) i <> 1))
+            Assert.DoesNotContain("secret", saved(1))
             Assert.NotSame(blank, form.PictureBox11.Image)
             Assert.Equal("from@example.com", form.TextBox3.Text)
+        End Using
+        Using form = Started()
+            Assert.Equal("secret", form.password.Text)
         End Using
     End Sub
 

@@ -10,7 +10,7 @@ Public Class ListTests
         Using form = Started()
             form.a.Text = "a@x.com"
             Press(form.Button1)
-            Assert.Equal({"b@x.com", "c@x.com"}, File.ReadAllLines("list1.csv"))
+            Assert.Equal({"b@x.com,Bob", "c@x.com"}, File.ReadAllLines("list1.csv"))
             Assert.Equal("Removing a@x.com....." & vbNewLine & "2 copies of a@x.com removed", form.TextBox1.Text)
             Assert.Equal("", form.a.Text)
         End Using
@@ -19,10 +19,10 @@ Public Class ListTests
     <Fact>
     Public Sub RemoveMemberDropsTheAddress()
         NewFolder()
-        File.WriteAllLines("list1.csv", {"a@x.com", "b@x.com"})
+        File.WriteAllLines("list1.csv", {"a@x.com", "b@x.com,Bob"})
         Using form = Started()
             form.removemember("a@x.com", "1")
-            Assert.Equal({"b@x.com"}, File.ReadAllLines("list1.csv"))
+            Assert.Equal({"b@x.com,Bob"}, File.ReadAllLines("list1.csv"))
         End Using
     End Sub
 

@@ -180,7 +180,7 @@ Partial Public Class Form1
         Dim writer As New StreamWriter(SettingsFile)
 
         writer.WriteLine(username.Text)
-        ' The password is kept protected for this Windows user, not as plain text.
+        ' The password is kept protected for this Windows user.
         writer.WriteLine(Convert.ToBase64String(ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(password.Text), Nothing, DataProtectionScope.CurrentUser)))
         writer.WriteLine("dummy line not used anymore")
         writer.WriteLine(authtype.Text)
@@ -230,7 +230,7 @@ Partial Public Class Form1
         FileClose(1)
 
         'START CACHE DELETION - IMPORTANT!
-        ' The browser of the last send is quit before a new one starts, so they don't pile up.
+        ' The browser of the last send is quit before a new one starts.
         If explorer1 IsNot Nothing Then explorer1.Quit()
         explorer1 = New SHDocVw.InternetExplorer
         explorer1.Visible = False

@@ -8,7 +8,7 @@ namespace LanraDex
     /// ComSourceInterfaces names __SMTP as the event interface, which is why events arrive through
     /// __SMTP_SinkHelper.
     /// </summary>
-    [ComImport, ComSourceInterfaces("LanraDex.__SMTP\x0000\x0000"), ClassInterface((short) 0), Guid("351E822B-F6D4-486E-A684-A91EFE102A6C"), TypeLibType((short) 32)]
+    [ComImport, ComSourceInterfaces("LanraDex.__SMTP\x0000\x0000"), ClassInterface(ClassInterfaceType.None), Guid("351E822B-F6D4-486E-A684-A91EFE102A6C"), TypeLibType(TypeLibTypeFlags.FControl)]
     public class SMTPClass : _SMTP, SMTP, __SMTP_Event
     {
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x60030046)]

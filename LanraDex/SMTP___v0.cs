@@ -8,7 +8,7 @@ namespace LanraDex
     /// Member order here must match the COM vtable exactly, because calls go by slot position and
     /// not by name. TypeLibType 0x10 marks the interface as hidden.
     /// </summary>
-    [ComImport, Guid("6EE37D63-FD62-47F5-934F-34201D4F9FA8"), TypeLibType((short) 0x10)]
+    [ComImport, Guid("6EE37D63-FD62-47F5-934F-34201D4F9FA8"), TypeLibType(TypeLibTypeFlags.FHidden)]
     public interface SMTP___v0
     {
         /// <summary>

@@ -8,7 +8,7 @@ namespace LanraDex
     /// SendEmail and SaveToEML keep the same slots. TypeLibType 0x10d0 marks it hidden, dual,
     /// non-extensible and dispatchable.
     /// </summary>
-    [ComImport, Guid("473A13B0-A44B-4025-B665-2E1FB3AA707E"), TypeLibType((short) 0x10d0)]
+    [ComImport, Guid("473A13B0-A44B-4025-B665-2E1FB3AA707E"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     public interface _SMTP
     {
         [SpecialName, MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]

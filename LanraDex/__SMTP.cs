@@ -9,7 +9,7 @@ namespace LanraDex
     /// DispId must match the sender's. TypeLibType 0x1090 marks it hidden, non-extensible and
     /// dispatchable.
     /// </summary>
-    [ComImport, TypeLibType((short) 0x1090), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), Guid("7BB6757C-0987-4873-B1EF-1908D79C57E8")]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), Guid("7BB6757C-0987-4873-B1EF-1908D79C57E8")]
     public interface __SMTP
     {
         /// <summary>

@@ -7,7 +7,7 @@ namespace LanraDex
     /// __SMTP_EventProvider, which turns each add and remove into an advise or unadvise on the
     /// component's connection point.
     /// </summary>
-    [ComEventInterface(typeof(__SMTP), typeof(__SMTP_EventProvider)), ComVisible(false), TypeLibType((short) 16)]
+    [ComEventInterface(typeof(__SMTP), typeof(__SMTP_EventProvider)), ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
     public interface __SMTP_Event
     {
         void add_MessageSaved(__SMTP_MessageSavedEventHandler handler);

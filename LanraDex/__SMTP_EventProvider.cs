@@ -36,7 +36,7 @@ namespace LanraDex {
             // One connection point for this interface serves all six events. If the lookup throws,
             // m_ConnectionPoint stays null and the next add tries Init again.
             this.m_ConnectionPointContainer.FindConnectionPoint(ref tmpIID, out tmpConnectionPoint);
-            this.m_ConnectionPoint = ((System.Runtime.InteropServices.UCOMIConnectionPoint)(tmpConnectionPoint));
+            this.m_ConnectionPoint = tmpConnectionPoint;
             // A fresh list is created on every Init, so it always belongs to the current
             // connection point.
             this.m_aEventSinkHelpers = new System.Collections.ArrayList();
@@ -56,11 +56,9 @@ namespace LanraDex {
                 // Every handler gets its own helper and its own advise, even when the same handler
                 // is added again, so each add pairs with exactly one remove.
                 LanraDex.__SMTP_SinkHelper tmpSinkHelper = new LanraDex.__SMTP_SinkHelper();
-                int tmpCookie = 0;
                 // Advise runs before the helper is stored, so if it throws, nothing is added to
                 // the list.
-                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpCookie);
-                tmpSinkHelper.m_dwCookie = tmpCookie;
+                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpSinkHelper.m_dwCookie);
                 tmpSinkHelper.m_MessageSavedDelegate = handler;
                 this.m_aEventSinkHelpers.Add(tmpSinkHelper);
             }
@@ -126,9 +124,7 @@ namespace LanraDex {
                     this.Init();
                 }
                 LanraDex.__SMTP_SinkHelper tmpSinkHelper = new LanraDex.__SMTP_SinkHelper();
-                int tmpCookie = 0;
-                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpCookie);
-                tmpSinkHelper.m_dwCookie = tmpCookie;
+                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpSinkHelper.m_dwCookie);
                 tmpSinkHelper.m_ErrorSMTPDelegate = handler;
                 this.m_aEventSinkHelpers.Add(tmpSinkHelper);
             }
@@ -179,9 +175,7 @@ namespace LanraDex {
                     this.Init();
                 }
                 LanraDex.__SMTP_SinkHelper tmpSinkHelper = new LanraDex.__SMTP_SinkHelper();
-                int tmpCookie = 0;
-                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpCookie);
-                tmpSinkHelper.m_dwCookie = tmpCookie;
+                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpSinkHelper.m_dwCookie);
                 tmpSinkHelper.m_StatusChangedDelegate = handler;
                 this.m_aEventSinkHelpers.Add(tmpSinkHelper);
             }
@@ -232,9 +226,7 @@ namespace LanraDex {
                     this.Init();
                 }
                 LanraDex.__SMTP_SinkHelper tmpSinkHelper = new LanraDex.__SMTP_SinkHelper();
-                int tmpCookie = 0;
-                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpCookie);
-                tmpSinkHelper.m_dwCookie = tmpCookie;
+                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpSinkHelper.m_dwCookie);
                 tmpSinkHelper.m_CloseSMTPDelegate = handler;
                 this.m_aEventSinkHelpers.Add(tmpSinkHelper);
             }
@@ -285,9 +277,7 @@ namespace LanraDex {
                     this.Init();
                 }
                 LanraDex.__SMTP_SinkHelper tmpSinkHelper = new LanraDex.__SMTP_SinkHelper();
-                int tmpCookie = 0;
-                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpCookie);
-                tmpSinkHelper.m_dwCookie = tmpCookie;
+                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpSinkHelper.m_dwCookie);
                 tmpSinkHelper.m_SendSMTPDelegate = handler;
                 this.m_aEventSinkHelpers.Add(tmpSinkHelper);
             }
@@ -338,9 +328,7 @@ namespace LanraDex {
                     this.Init();
                 }
                 LanraDex.__SMTP_SinkHelper tmpSinkHelper = new LanraDex.__SMTP_SinkHelper();
-                int tmpCookie = 0;
-                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpCookie);
-                tmpSinkHelper.m_dwCookie = tmpCookie;
+                this.m_ConnectionPoint.Advise(tmpSinkHelper, out tmpSinkHelper.m_dwCookie);
                 tmpSinkHelper.m_ConnectSMTPDelegate = handler;
                 this.m_aEventSinkHelpers.Add(tmpSinkHelper);
             }

@@ -25,7 +25,6 @@ namespace LanraDex
             if (this.m_MessageSavedDelegate != null)
             {
                 this.m_MessageSavedDelegate();
-                return;
             }
         }
 
@@ -38,7 +37,6 @@ namespace LanraDex
             if (this.m_ErrorSMTPDelegate != null)
             {
                 this.m_ErrorSMTPDelegate(number, ref description);
-                return;
             }
         }
 
@@ -47,7 +45,6 @@ namespace LanraDex
             if (this.m_StatusChangedDelegate != null)
             {
                 this.m_StatusChangedDelegate(status);
-                return;
             }
         }
 
@@ -56,7 +53,6 @@ namespace LanraDex
             if (this.m_CloseSMTPDelegate != null)
             {
                 this.m_CloseSMTPDelegate();
-                return;
             }
         }
 
@@ -65,7 +61,6 @@ namespace LanraDex
             if (this.m_SendSMTPDelegate != null)
             {
                 this.m_SendSMTPDelegate();
-                return;
             }
         }
 
@@ -74,7 +69,6 @@ namespace LanraDex
             if (this.m_ConnectSMTPDelegate != null)
             {
                 this.m_ConnectSMTPDelegate();
-                return;
             }
         }
 

@@ -90,7 +90,7 @@ Partial Public Class Form1
         Me.Label41 = New System.Windows.Forms.Label
         Me.GroupBox5 = New System.Windows.Forms.GroupBox
         Me.Label2 = New System.Windows.Forms.Label
-        Me.a = New System.Windows.Forms.TextBox
+        Me.deleteaddress = New System.Windows.Forms.TextBox
         Me.Button1 = New System.Windows.Forms.Button
         Me.Upgrade = New System.Windows.Forms.TabPage
         Me.PictureBox3 = New System.Windows.Forms.PictureBox
@@ -979,7 +979,7 @@ Partial Public Class Form1
         'GroupBox5
         '
         Me.GroupBox5.Controls.Add(Me.Label2)
-        Me.GroupBox5.Controls.Add(Me.a)
+        Me.GroupBox5.Controls.Add(Me.deleteaddress)
         Me.GroupBox5.Controls.Add(Me.Button1)
         Me.GroupBox5.Location = New System.Drawing.Point(16, 208)
         Me.GroupBox5.Name = "GroupBox5"
@@ -999,13 +999,13 @@ Partial Public Class Form1
         '
         'a
         '
-        Me.a.AccessibleDescription = "a"
-        Me.a.AccessibleName = "a"
-        Me.a.Location = New System.Drawing.Point(8, 24)
-        Me.a.Name = "a"
-        Me.a.Size = New System.Drawing.Size(176, 20)
-        Me.a.TabIndex = 0
-        Me.a.Text = AppReader.GetValue("a.Text", GetType(System.String))
+        Me.deleteaddress.AccessibleDescription = "a"
+        Me.deleteaddress.AccessibleName = "a"
+        Me.deleteaddress.Location = New System.Drawing.Point(8, 24)
+        Me.deleteaddress.Name = "a"
+        Me.deleteaddress.Size = New System.Drawing.Size(176, 20)
+        Me.deleteaddress.TabIndex = 0
+        Me.deleteaddress.Text = AppReader.GetValue("a.Text", GetType(System.String))
         '
         'Button1
         '

@@ -1,8 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
-
     Public totalcount As Integer
     Friend WithEvents ProgressBar3 As System.Windows.Forms.ProgressBar
     Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
@@ -73,7 +71,7 @@ Partial Public Class Form1
         Dim listno As Integer
         Dim entry As Integer
         Dim cl As Integer
-        Dim addtwo As String
+        Dim malformed As String
         Dim malformymember As String
         Dim duplicatecount As Integer = 0
         i = 0
@@ -81,10 +79,10 @@ Partial Public Class Form1
         DupCheck = 0
         Dim datalocation As String
         Dim templist As String
-        Dim rnt As String
+        Dim dedupedlist As String
         datalocation = datapath & "\list1.csv"
         templist = datapath & "\list-temp.csv"
-        rnt = datapath & "\temp.csv"
+        dedupedlist = datapath & "\temp.csv"
         FileOpen(7, datalocation, OpenMode.Input)
         Do While Not EOF(7)
             fd = LineInput(7)
@@ -108,7 +106,7 @@ Partial Public Class Form1
         Do Until i = listno
             If members(i) <> members(i + 1) Then
                 If members(i) <> "" Then
-                    objWriter = System.IO.File.AppendText(rnt)
+                    objWriter = System.IO.File.AppendText(dedupedlist)
                     objWriter.WriteLine(members(i))
                     objWriter.Close()
                     found = "yes"
@@ -125,15 +123,15 @@ Partial Public Class Form1
             i = i + 1
         Loop
         If (members(i) <> "") Then
-            objWriter = System.IO.File.AppendText(rnt)
+            objWriter = System.IO.File.AppendText(dedupedlist)
             objWriter.WriteLine(members(i))
             objWriter.Close()
             found = "yes"
         End If
         If found = "yes" Then
             System.IO.File.Delete(datalocation)
-            System.IO.File.Copy(rnt, datalocation)
-            System.IO.File.Delete(rnt)
+            System.IO.File.Copy(dedupedlist, datalocation)
+            System.IO.File.Delete(dedupedlist)
         End If
         i = 0
         datalocation = datapath & "\list1.csv"
@@ -142,24 +140,24 @@ Partial Public Class Form1
         Do While Not EOF(5)
             cl = cl + 1
             malformymember = LineInput(5)
-            If malformymember.IndexOf(".") = -1 Then addtwo = "yes"
-            If malformymember.IndexOf("@") = -1 Then addtwo = "yes"
-            If malformymember.IndexOf("<") <> -1 Then addtwo = "yes"
-            If malformymember.IndexOf(">") <> -1 Then addtwo = "yes"
-            If malformymember.IndexOf("(") <> -1 Then addtwo = "yes"
-            If malformymember.IndexOf(")") <> -1 Then addtwo = "yes"
-            If malformymember.IndexOf("?") <> -1 Then addtwo = "yes"
-            If malformymember.IndexOf("$") <> -1 Then addtwo = "yes"
-            If malformymember.IndexOf("€") <> -1 Then addtwo = "yes"
+            If malformymember.IndexOf(".") = -1 Then malformed = "yes"
+            If malformymember.IndexOf("@") = -1 Then malformed = "yes"
+            If malformymember.IndexOf("<") <> -1 Then malformed = "yes"
+            If malformymember.IndexOf(">") <> -1 Then malformed = "yes"
+            If malformymember.IndexOf("(") <> -1 Then malformed = "yes"
+            If malformymember.IndexOf(")") <> -1 Then malformed = "yes"
+            If malformymember.IndexOf("?") <> -1 Then malformed = "yes"
+            If malformymember.IndexOf("$") <> -1 Then malformed = "yes"
+            If malformymember.IndexOf("€") <> -1 Then malformed = "yes"
             entry = entry + 1
-            If addtwo <> "yes" Then
+            If malformed <> "yes" Then
                 objWriter = System.IO.File.AppendText(templist)
                 objWriter.WriteLine(malformymember)
                 objWriter.Close()
                 c = c + 1
                 entry = entry - 1
             End If
-            addtwo = "no"
+            malformed = "no"
             Dim progress As Object
             progress = cl / totalcount * 100
             If progress > 100 Then progress = 100
@@ -189,7 +187,6 @@ Partial Public Class Form1
         Dim commaPos As Integer
         Dim filename As String
         Dim infile, outfile As System.IO.FileStream
-        Dim target As String = member
         filename = datapath & "\list1.csv"
         infile = New System.IO.FileStream(filename, IO.FileMode.Open, IO.FileAccess.Read)
         Dim lineLength As Integer
@@ -202,8 +199,8 @@ Partial Public Class Form1
                 lineLength = Len(entryLine)
                 commaPos = entryLine.IndexOf(",")
                 If commaPos = -1 Then commaPos = lineLength
-                If entryLine.Substring(0, commaPos) <> target Then writer.WriteLine(entryLine)
-                If entryLine.Substring(0, commaPos) = target Then removed = removed + 1
+                If entryLine.Substring(0, commaPos) <> member Then writer.WriteLine(entryLine)
+                If entryLine.Substring(0, commaPos) = member Then removed = removed + 1
             Loop
             reader.Close()
             writer.Close()
@@ -216,7 +213,7 @@ Partial Public Class Form1
             reader.Close()
             writer.Close()
         End Try
-        a.Text = ""
+        deleteaddress.Text = ""
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         'count total entries
@@ -232,9 +229,6 @@ Partial Public Class Form1
         TextBox10.Text = totalmember
         FileClose(1)
     End Sub
-
-#End Region
-
 
     Private Sub LinkLabel2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
         ' call terms and conditions

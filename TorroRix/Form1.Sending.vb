@@ -25,7 +25,7 @@ Partial Public Class Form1
     Public WithEvents oSMTP As LanraDex.SMTP = CreateObject("LanraDex.SMTP")
     Public WithEvents xlApp As Excel.Application
     Public WithEvents explorer1 As SHDocVw.InternetExplorer
-    Friend WithEvents a As System.Windows.Forms.TextBox
+    Friend WithEvents deleteaddress As System.Windows.Forms.TextBox
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
     Friend WithEvents password As System.Windows.Forms.TextBox
     Friend WithEvents username As System.Windows.Forms.TextBox
@@ -59,7 +59,7 @@ Partial Public Class Form1
         Me.Enabled = False
         Dim deleteemail, holderstring, wholeline As String
         Dim thislen, found, deleted As Integer
-        deleteemail = a.Text
+        deleteemail = deleteaddress.Text
         Dim filelistdata As String = datapath & "\list" & listnumber & ".csv"
         ' OpenOrCreate means a missing list file is created empty, so the loop reads nothing and
         ' removes nothing.
@@ -122,7 +122,7 @@ Partial Public Class Form1
         End Try
 
         ' The address box is cleared after every attempt, including after an error.
-        a.Text = ""
+        deleteaddress.Text = ""
         Me.Enabled = True
         Me.Cursor = Cursors.Arrow
 
@@ -557,7 +557,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' The send button is enabled exactly when the message box is not empty.
     ''' </summary>
-    Private Sub message_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles message.TextChanged
+    Private Sub message_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles message.TextChanged
         'Disable the send button until something is in the text box.
         If Me.message.Text <> "" Then
             Me.sendnow.Enabled = True
@@ -570,24 +570,24 @@ Partial Public Class Form1
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         'import text or htm file
-        Dim message, inputfile As String
-        Dim mossel As New OpenFileDialog
-        mossel.Filter = "HTM Files (*.htm)|*.htm|HTML Files (*.html)|*.html|TEXT Files (*.txt)|*.txt|ALL Files (*.*)|*.*"
-        mossel.Title = "Open an HTM / HTML or TXT file"
-        mossel.ShowDialog()
+        Dim messagetext, inputline As String
+        Dim OFD As New OpenFileDialog
+        OFD.Filter = "HTM Files (*.htm)|*.htm|HTML Files (*.html)|*.html|TEXT Files (*.txt)|*.txt|ALL Files (*.*)|*.*"
+        OFD.Title = "Open an HTM / HTML or TXT file"
+        OFD.ShowDialog()
         ' A cancelled dialog leaves FileName empty, so the message box is left unchanged.
-        If mossel.FileName = "" Then
+        If OFD.FileName = "" Then
         Else
             Try
-                FileOpen(1, mossel.FileName, OpenMode.Input)
+                FileOpen(1, OFD.FileName, OpenMode.Input)
                 While Not EOF(1)
-                    inputfile = LineInput(1)
+                    inputline = LineInput(1)
                     ' Each line is re-joined with vbNewLine, so the result always ends with a line
                     ' break.
-                    message = message + inputfile + vbNewLine
+                    messagetext = messagetext + inputline + vbNewLine
                 End While
             Catch
-                MsgBox("Error opening HTML file", 0)
+                MsgBox("Error opening HTML file", MsgBoxStyle.OkOnly)
             Finally
                 ' File number 1 is closed here even if FileOpen failed, so it is free for the send
                 ' loop.
@@ -596,7 +596,7 @@ Partial Public Class Form1
 
             ' This also runs after a read error, so the box receives whatever lines were read
             ' before the error, or becomes empty.
-            Me.message.Text = message
+            Me.message.Text = messagetext
         End If
     End Sub
 End Class

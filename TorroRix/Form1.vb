@@ -1,9 +1,3 @@
-Imports Tools
-Imports Microsoft.Win32
-Imports System.Security.AccessControl
-Imports System.Text.Encoding
-Imports System.Net.Mail
-
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

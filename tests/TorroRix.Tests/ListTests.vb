@@ -8,11 +8,11 @@ Public Class ListTests
         NewFolder()
         File.WriteAllLines("list1.csv", {"a@x.com", "b@x.com,Bob", "a@x.com,Al", "c@x.com"})
         Using form = Started()
-            form.a.Text = "a@x.com"
+            form.deleteaddress.Text = "a@x.com"
             Press(form.Button1)
             Assert.Equal({"b@x.com,Bob", "c@x.com"}, File.ReadAllLines("list1.csv"))
             Assert.Equal("Removing a@x.com....." & vbNewLine & "2 copies of a@x.com removed", form.TextBox1.Text)
-            Assert.Equal("", form.a.Text)
+            Assert.Equal("", form.deleteaddress.Text)
         End Using
     End Sub
 

@@ -50,8 +50,8 @@ Partial Public Class Form1
     Friend WithEvents PictureBox11 As System.Windows.Forms.PictureBox
 
     ''' <summary>
-    ''' Removes every line whose first comma-separated field equals the address in box a. The list
-    ''' file is rewritten through listout.txt in the working directory, not in datapath.
+    ''' Removes every line whose first comma-separated field equals the address in deleteaddress. The
+    ''' list file is rewritten through listout.txt in the working directory, not in datapath.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         'Remove
